@@ -430,7 +430,7 @@ Public Class F10_メイン処理
             FM01.FUNC_現在値設定(i + 1)
 
             Try
-                R("入力ファイルのパス") = L_FileNameInp.ToUpper
+                R("入力ファイルのパス") = L_FileNameInp
                 L_FileNamePath1 = SubGet_Filename__Serch2(R("入力ファイルのパス"))
                 '日付データが無効な場合、ファイルの更新日時を採用する
                 If IsDate(L_FileNamePath1) = False Then
@@ -464,7 +464,7 @@ Public Class F10_メイン処理
                 ' The output path is the save folder, then the date folder, then the upper-cased
                 ' file name. Files with the same name and date from different inputs map to the
                 ' same output path.
-                R("出力ファイルのパス") = L_FilePathOut.ToUpper
+                R("出力ファイルのパス") = L_FilePathOut
 
                 DT1.Rows.Add(R)
                 Application.DoEvents()
@@ -518,7 +518,7 @@ Public Class F10_メイン処理
                     Try
                         Dim Obj1 As Image
                         Dim FS1 As New FileStream(R("入力ファイルのパス"), FileMode.Open, FileAccess.Read)
-                        Dim Bmp1 As New Bitmap(FS1)
+                        Dim Bmp1 As Bitmap = Image.FromStream(FS1)
                         Obj1 = Bmp1
                         FS1.Close()
                         Bmp1.Dispose()
