@@ -85,6 +85,7 @@ Public Class SortTests
         Other("notes_20200101.txt")
         Directory.CreateDirectory(Path.Combine(Inp, "sub"))
         Picture(Path.Combine("sub", "IMG_20170101.jpg"))
+        File.SetLastAccessTime(Path.Combine(Inp, "IMG_20190131_1234.jpg"), Stamp.AddHours(1))
         Folders(Inp, Save)
 
         Dim texts = Run(Form.BTN_実行)
@@ -92,7 +93,7 @@ Public Class SortTests
         Assert.Equal({"2018年05月06日/NODATE.PNG", "2019年01月31日/IMG_20190131_1234.JPG", "2020年01月02日/20191332_20200102.JPG"}, Saved())
         Dim copy = Path.Combine(Save, "2019年01月31日", "IMG_20190131_1234.JPG")
         Assert.Equal(Stamp, File.GetLastWriteTime(copy))
-        Assert.Equal(File.GetLastAccessTime(Path.Combine(Inp, "IMG_20190131_1234.jpg")).ToString(), File.GetLastAccessTime(copy).ToString())
+        Assert.Equal(Stamp.AddHours(1), File.GetLastAccessTime(copy))
         Assert.Equal(2, texts.Count)
         Assert.Contains("入力ファイル数=4件", texts(1))
         Assert.Contains("出力ファイル数=3件", texts(1))
