@@ -820,7 +820,7 @@ Partial Class F10_メイン処理
         Me.TXT_画像拡張子_03.Size = New System.Drawing.Size(54, 22)
         Me.TXT_画像拡張子_03.TabIndex = 20
         Me.TXT_画像拡張子_03.TabStop = False
-        Me.TXT_画像拡張子_03.Text = "PING"
+        Me.TXT_画像拡張子_03.Text = "PNG"
         Me.TXT_画像拡張子_03.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'F10_メイン処理

@@ -299,8 +299,11 @@ Public Class F10_メイン処理
             End If
         End If
         ' The case-insensitive text comparison stops the clear option from deleting the input
-        ' folder, which would happen if input and output were the same path.
-        If L_Label.Text.ToUpper = L_Label2.Text.ToUpper Then
+        ' folder, which would happen if input and output were the same path, or if the save folder
+        ' held the input folder while the clear is checked.
+        If L_Label.Text.ToUpper = L_Label2.Text.ToUpper OrElse _
+            (If(P_Type = 0, CHK_画像フォルダのクリア, CHK_動画フォルダのクリア).Checked AndAlso _
+             (L_Label.Text.ToUpper & IO.Path.DirectorySeparatorChar).StartsWith(L_Label2.Text.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)) Then
             MessageBox.Show("同一フォルダが指定されています。", "確認")
             L_Label.BackColor = Color.MistyRose
             L_Label2.BackColor = Color.MistyRose

@@ -315,7 +315,7 @@ Partial Public Class UCTL_TXTBOX_10
                 ' over selected text. Setting Text to "" raises this event again, but "" is not
                 ' numeric, so it stops there.
                 If IsNumeric(Me.Text) Then
-                    If CLng(Me.Text) = 0 Then
+                    If CDbl(Me.Text) = 0 Then
                         Me.Text = ""
                     End If
                 End If

@@ -87,6 +87,8 @@ Public Class UCTL_TXTBOX_10Tests
         Assert.Equal("", box.Text)
         box.Text = "10"
         Assert.Equal("10", box.Text)
+        box.Text = "123456789012345678901234"
+        Assert.Equal("123456789012345678901234", box.Text)
         box.PRP_入力文字種別 = 0
         box.Text = "0"
         Assert.Equal("0", box.Text)

@@ -149,6 +149,13 @@ Public Class SortTests
         Folders(Inp, Save)
         Run(Form.BTN_実行)
         Assert.Equal({"2019年01月31日/IMG_20190131.JPG"}, Saved())
+
+        ' A save folder that holds the input folder is refused while the clear is checked, and only then.
+        Folders(Inp, Root)
+        Assert.Equal({"同一フォルダが指定されています。"}, Run(Form.BTN_実行, DialogResult.No))
+        Assert.True(File.Exists(Path.Combine(Inp, "IMG_20190131.jpg")))
+        Form.CHK_画像フォルダのクリア.Checked = False
+        Assert.Equal({"画像ファイルの仕分処理を開始します 実行しますか？"}, Run(Form.BTN_実行, DialogResult.No))
     End Sub
 
     <Fact>
