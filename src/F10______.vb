@@ -348,7 +348,7 @@ Public Class F10_メイン処理
                 Name1 = Replace(System.IO.Path.GetExtension(fileNames(i)).ToUpper, ".", "")
                 ' Values loaded from settings may not be upper case, so ToUpper is applied here as
                 ' well as through CharacterCasing.
-                If Name1 = TXT_画像拡張子_01.Text.ToUpper OrElse _
+                If Name1 <> "" AndAlso (Name1 = TXT_画像拡張子_01.Text.ToUpper OrElse _
                     Name1 = TXT_画像拡張子_02.Text.ToUpper OrElse _
                     Name1 = TXT_画像拡張子_03.Text.ToUpper OrElse _
                     Name1 = TXT_画像拡張子_04.Text.ToUpper OrElse _
@@ -356,7 +356,7 @@ Public Class F10_メイン処理
                     Name1 = TXT_画像拡張子_06.Text.ToUpper OrElse _
                     Name1 = TXT_画像拡張子_07.Text.ToUpper OrElse _
                     Name1 = TXT_画像拡張子_08.Text.ToUpper OrElse _
-                    Name1 = TXT_画像拡張子_09.Text.ToUpper Then
+                    Name1 = TXT_画像拡張子_09.Text.ToUpper) Then
                     fileList_Inp.Add(fileNames(i))
                 End If
                 Application.DoEvents()
@@ -364,7 +364,7 @@ Public Class F10_メイン処理
         Else
             For i As Integer = 0 To fileNames.Count - 1
                 Name1 = Replace(System.IO.Path.GetExtension(fileNames(i)).ToUpper, ".", "")
-                If Name1 = TXT_動画拡張子_01.Text.ToUpper OrElse _
+                If Name1 <> "" AndAlso (Name1 = TXT_動画拡張子_01.Text.ToUpper OrElse _
                     Name1 = TXT_動画拡張子_02.Text.ToUpper OrElse _
                     Name1 = TXT_動画拡張子_03.Text.ToUpper OrElse _
                     Name1 = TXT_動画拡張子_04.Text.ToUpper OrElse _
@@ -372,7 +372,7 @@ Public Class F10_メイン処理
                     Name1 = TXT_動画拡張子_06.Text.ToUpper OrElse _
                     Name1 = TXT_動画拡張子_07.Text.ToUpper OrElse _
                     Name1 = TXT_動画拡張子_08.Text.ToUpper OrElse _
-                    Name1 = TXT_動画拡張子_09.Text.ToUpper Then
+                    Name1 = TXT_動画拡張子_09.Text.ToUpper) Then
                     fileList_Inp.Add(fileNames(i))
                 End If
                 Application.DoEvents()
@@ -520,11 +520,11 @@ Public Class F10_メイン処理
                 If L_Cnt = 0 Then
                     Try
                         Dim Obj1 As Image
-                        Dim FS1 As New FileStream(R("入力ファイルのパス"), FileMode.Open, FileAccess.Read)
-                        Dim Bmp1 As Bitmap = Image.FromStream(FS1)
-                        Obj1 = Bmp1
-                        FS1.Close()
-                        Bmp1.Dispose()
+                        Using FS1 As New FileStream(R("入力ファイルのパス"), FileMode.Open, FileAccess.Read)
+                            Dim Bmp1 As Bitmap = Image.FromStream(FS1)
+                            Obj1 = Bmp1
+                            Bmp1.Dispose()
+                        End Using
                     Catch ex As Exception
                         ' An image that cannot be decoded is not copied and is not added to
                         ' cntFileOut or cntFileHai.

@@ -252,6 +252,7 @@ Public Class UCTL_BTN_90
     ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
             '-------------------------------------------------------------------------------
+            If Me._BackBaseImage IsNot Nothing Then Me._BackBaseImage.Dispose()
             Me._BackBaseImage = Me.GetButtonImage()
             e.Graphics.DrawImage(Me._BackBaseImage, 0, 0)
             GC.Collect()
@@ -283,7 +284,8 @@ Public Class UCTL_BTN_90
             Hover.SurroundColors = {Color.FromArgb(0, 0, 0, 0)}
             ' Every fill until ResetClip is limited to the capsule, so wide strokes along the path
             ' only show their inner half.
-            g.Clip = New Region(path)
+            Dim ClipRegion As New Region(path)
+            g.Clip = ClipRegion
             '''''''-------------------------------------------------------------------------------
             Dim TopBodyColor As LinearGradientBrush
             Dim ShadowBrush As LinearGradientBrush
@@ -359,7 +361,7 @@ Public Class UCTL_BTN_90
             ' Style 1 is FontStyle.Bold, whatever the Font's own style. emSize is the point size
             ' times 1.2, so a 9 pt font gives 10.8.
             GP.AddString(Me.Text, _
-                         New FontFamily(Me.Font.Name), _
+                         Me.Font.FontFamily, _
                          1, _
                          CType(Me.Font.SizeInPoints * 1.2, Single), _
                          TextRectangle, _
@@ -403,6 +405,10 @@ Public Class UCTL_BTN_90
             Hover.Dispose()
             InnerCutoutPath.Dispose()
             InnerCutoutBrush.Dispose()
+            InnerBorderBrush.Dispose()
+            BodyShadowBrush.Dispose()
+            formatprinting.Dispose()
+            ClipRegion.Dispose()
 
             shadowPen.Dispose()
             ShadowBrush.Dispose()
@@ -413,6 +419,7 @@ Public Class UCTL_BTN_90
         Catch ex As Exception
 
         End Try
+        g.Dispose()
 
         Return bmp
         '_-------------------------------------------------------------------------------

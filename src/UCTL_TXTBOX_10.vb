@@ -222,12 +222,13 @@ Partial Public Class UCTL_TXTBOX_10
             End Select
             Exit Sub
         End If
-        ' Backspace leaves here so deletion works in every mode. A "." matches the first case and
-        ' still goes through the mode check below, so mode 1 rejects it.
+        ' Backspace and the other control characters, such as Ctrl+C and Ctrl+V, leave here so
+        ' deletion and the clipboard work in every mode. A "." matches the first case and still goes
+        ' through the mode check below, so mode 1 rejects it.
         Select Case e.KeyChar
             Case "."
             Case Else
-                If e.KeyChar = ChrW(8) Or e.KeyChar = "."c Then
+                If Char.IsControl(e.KeyChar) Or e.KeyChar = "."c Then
                     Exit Sub
                 End If
         End Select
