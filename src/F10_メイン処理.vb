@@ -434,7 +434,7 @@ Public Class F10_メイン処理
 
             Try
                 R("入力ファイルのパス") = L_FileNameInp
-                L_FileNamePath1 = SubGet_Filename__Serch2(R("入力ファイルのパス"))
+                L_FileNamePath1 = SUB_ファイル名から日付取得(R("入力ファイルのパス"))
                 '日付データが無効な場合、ファイルの更新日時を採用する
                 If IsDate(L_FileNamePath1) = False Then
                     R("撮影日") = File.GetLastWriteTime(L_FileNameInp).ToString
@@ -562,7 +562,7 @@ Public Class F10_メイン処理
     '=========================================================================================================================================================
     ' ファイル名から日付データを取得する
     '=========================================================================================================================================================
-    Private Function SubGet_Filename__Serch2(ByVal FileP As String) As String
+    Private Function SUB_ファイル名から日付取得(ByVal FileP As String) As String
         Dim L_File1 As String = ""
         Dim L_FileN As String = System.IO.Path.GetFileName(FileP).ToUpper
 
