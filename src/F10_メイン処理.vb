@@ -519,10 +519,8 @@ Public Class F10_メイン処理
                 ' files that will not be copied.
                 If L_Cnt = 0 Then
                     Try
-                        Dim Obj1 As Image
                         Using FS1 As New FileStream(R("入力ファイルのパス"), FileMode.Open, FileAccess.Read)
                             Dim Bmp1 As Bitmap = Image.FromStream(FS1)
-                            Obj1 = Bmp1
                             Bmp1.Dispose()
                         End Using
                     Catch ex As Exception
