@@ -212,7 +212,7 @@ Partial Public Class UCTL_TXTBOX_10
         ' Enter is dealt with before any character filter, so it is never rejected. With 0, the
         ' last control in tab order does not wrap to the first; with 1 it wraps; with 2 nothing
         ' moves.
-        If e.KeyChar = Microsoft.VisualBasic.Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Select Case PRP_自動カーソル移動
                 Case 0
                     Me.FindForm.SelectNextControl(Me, True, True, True, False)
