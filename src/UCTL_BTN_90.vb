@@ -162,8 +162,7 @@ Public Class UCTL_BTN_90
     <Browsable(False), EditorBrowsable(EditorBrowsableState.Never)> _
     Public Overrides Property MinimumSize() As System.Drawing.Size
         Get
-            Dim value As New Size(30, 30)
-            Return value
+            Return New Size(30, 30)
         End Get
         Set(ByVal value As System.Drawing.Size)
             MyBase.MinimumSize = value
@@ -210,9 +209,7 @@ Public Class UCTL_BTN_90
                                       ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         '-------------------------------------------------------------------------------
         Me._MU = True
-        ' sender is this control, since these handlers only handle MyBase events.
-        Dim ctrl As Control = CType(sender, Control)
-        ctrl.Refresh()
+        Me.Refresh()
     End Sub
 
     Private Sub CloseButton_MouseLeave(ByVal sender As Object, _
@@ -220,8 +217,7 @@ Public Class UCTL_BTN_90
         '-------------------------------------------------------------------------------
         Me._Hov = False
         Me._ReDrowFlag = False
-        Dim ctrl As Control = CType(sender, Control)
-        ctrl.Refresh()
+        Me.Refresh()
     End Sub
 
     ''' <summary>
@@ -233,8 +229,7 @@ Public Class UCTL_BTN_90
         '-------------------------------------------------------------------------------
         Me._Hov = True
         If Me._ReDrowFlag = False Then
-            Dim ctrl As Control = CType(sender, Control)
-            ctrl.Invalidate(False)
+            Me.Invalidate(False)
             Me._ReDrowFlag = True
         End If
     End Sub
@@ -243,8 +238,7 @@ Public Class UCTL_BTN_90
                                     ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         '-------------------------------------------------------------------------------
         Me._MU = False
-        Dim ctrl As Control = CType(sender, Control)
-        ctrl.Refresh()
+        Me.Refresh()
     End Sub
 
     '-------------------------------------------------------------------------------
@@ -358,11 +352,11 @@ Public Class UCTL_BTN_90
                 .Alignment = StringAlignment.Center
                 .LineAlignment = StringAlignment.Center
             End With
-            ' Style 1 is FontStyle.Bold, whatever the Font's own style. emSize is the point size
-            ' times 1.2, so a 9 pt font gives 10.8.
+            ' The text is bold, whatever the Font's own style. emSize is the point size times 1.2,
+            ' so a 9 pt font gives 10.8.
             GP.AddString(Me.Text, _
                          Me.Font.FontFamily, _
-                         1, _
+                         FontStyle.Bold, _
                          CType(Me.Font.SizeInPoints * 1.2, Single), _
                          TextRectangle, _
                          formatprinting)
