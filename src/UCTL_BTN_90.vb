@@ -5,7 +5,7 @@ Imports System.ComponentModel
 Public Class UCTL_BTN_90
     Private _Hov As Boolean = False
     Private _MP As Point
-    Private _MU As Boolean = False
+    Private _Pressed As Boolean = False
     Private _BackBaseImage As Bitmap
     '-------------------------------------------------------------------------------
     Private _InnerBorderWidth As Integer = 5
@@ -16,13 +16,13 @@ Public Class UCTL_BTN_90
     Private _BodyTopColor As Color = Color.Blue
     Private _BodyBottomColor As Color = Color.Aqua
     Private _SkeletonStyle As Boolean = False
-    Private _grbGamma1 As Boolean = False
+    Private _GammaCorrection As Boolean = False
     '-------------------------------------------------------------------------------
     Private _BorderWidth As Integer = 1
     Private _BorderStartColor As Color = Color.DarkGray
     Private _BorderEndColor As Color = Color.LightGray
     '-------------------------------------------------------------------------------
-    Private _ReDrowFlag As Boolean = False
+    Private _ReDrawFlag As Boolean = False
 
     Private _Font As Font
 
@@ -106,10 +106,10 @@ Public Class UCTL_BTN_90
 
     Public Property PRP_グラデーション() As Boolean
         Get
-            Return Me._grbGamma1
+            Return Me._GammaCorrection
         End Get
         Set(ByVal value As Boolean)
-            Me._grbGamma1 = value
+            Me._GammaCorrection = value
             Me.Refresh()
         End Set
     End Property
@@ -205,44 +205,44 @@ Public Class UCTL_BTN_90
 
 #End Region
 
-    Private Sub CloseButton_MouseDown(ByVal sender As Object, _
+    Private Sub UCTL_BTN_90_MouseDown(ByVal sender As Object, _
                                       ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         '-------------------------------------------------------------------------------
-        Me._MU = True
+        Me._Pressed = True
         Me.Refresh()
     End Sub
 
-    Private Sub CloseButton_MouseLeave(ByVal sender As Object, _
+    Private Sub UCTL_BTN_90_MouseLeave(ByVal sender As Object, _
                                        ByVal e As System.EventArgs) Handles MyBase.MouseLeave
         '-------------------------------------------------------------------------------
         Me._Hov = False
-        Me._ReDrowFlag = False
+        Me._ReDrawFlag = False
         Me.Refresh()
     End Sub
 
     ''' <summary>
-    ''' Handles MouseEnter. _ReDrowFlag limits it to one invalidation per entry, and MouseLeave
+    ''' _ReDrawFlag limits this to one invalidation per entry, and MouseLeave
     ''' clears the flag.
     ''' </summary>
-    Private Sub CloseButton_MouseMove(ByVal sender As Object, _
+    Private Sub UCTL_BTN_90_MouseEnter(ByVal sender As Object, _
                                       ByVal e As System.EventArgs) Handles MyBase.MouseEnter
         '-------------------------------------------------------------------------------
         Me._Hov = True
-        If Me._ReDrowFlag = False Then
+        If Me._ReDrawFlag = False Then
             Me.Invalidate(False)
-            Me._ReDrowFlag = True
+            Me._ReDrawFlag = True
         End If
     End Sub
 
-    Private Sub CloseButton_MouseUp(ByVal sender As Object, _
+    Private Sub UCTL_BTN_90_MouseUp(ByVal sender As Object, _
                                     ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         '-------------------------------------------------------------------------------
-        Me._MU = False
+        Me._Pressed = False
         Me.Refresh()
     End Sub
 
     '-------------------------------------------------------------------------------
-    Private Sub CloseButton_Paint(ByVal sender As Object, _
+    Private Sub UCTL_BTN_90_Paint(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
             '-------------------------------------------------------------------------------
@@ -328,7 +328,7 @@ Public Class UCTL_BTN_90
                 BodyShadowBrush = New LinearGradientBrush(BodyShadowRect, Color.FromArgb(50, 100, 100, 100), Color.Transparent, LinearGradientMode.Vertical)
                 Hover.CenterPoint = New Point(CType(Hover.CenterPoint.X, Integer), CType(Hover.Rectangle.Bottom, Integer))
             End If
-            TopBodyColor.GammaCorrection = Me._grbGamma1
+            TopBodyColor.GammaCorrection = Me._GammaCorrection
             ' Only about 3.5 px of this 7 px pen shows, because the clip removes the outer half.
             Dim shadowPen As Pen = New Pen(ShadowBrush, 7)
             '''''''-------------------------------------------------------------------------------
@@ -371,7 +371,7 @@ Public Class UCTL_BTN_90
             '''''''-------------------------------------------------------------------------------
             If Me._Hov Then
                 g.FillPath(Hover, path)
-                If Not Me._MU Then
+                If Not Me._Pressed Then
                     ' Not pressed: a faint white lift on the highlight. Pressed: a dark wash over
                     ' the whole body.
                     g.FillPath(New SolidBrush(Color.FromArgb(20, 255, 255, 255)), InnerCutoutPath)
